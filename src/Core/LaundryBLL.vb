@@ -1,0 +1,69 @@
+Imports System.Configuration
+Imports Mono.Data.Sqlite
+Imports Cylaza.Mediware.CAS.Domain
+
+Namespace Cylaza.Mediware.CAS.Core
+    Public Class LaundryBLL
+
+        Private Function OpenConnection() As SqliteConnection
+            Dim connection As New SqliteConnection(ConfigurationManager.ConnectionStrings("Laundry").ConnectionString)
+            connection.Open()
+            Return connection
+        End Function
+
+        ' Lines of the documents that sent dresses to tailors, fully delivered ones included.
+        ' A date left at its default sets no bound on that side; an empty tailor and a docNo of 0
+        ' set no filter. The tailor matches a tailor's code or name.
+        Public Function GetTailorDeliveryDressData(fromDate As Date, toDate As Date, tailor As String, docNo As Integer) As DataTable
+            Using connection As SqliteConnection = OpenConnection(),
+                  command As New SqliteCommand("SELECT l.Serial, l.SLno, t.TailorName AS TAILORNAME, l.TailorCode AS TAILORCODE, i.ItemName, l.ItemCode, l.RequiredQty, l.TailoringRate, l.IssuedQty" &
+                    " FROM DressToTailor l JOIN Tailor t ON t.TailorCode = l.TailorCode JOIN Item i ON i.ItemCode = l.ItemCode" &
+                    " WHERE (@fromDate IS NULL OR l.DocDate >= @fromDate) AND (@toDate IS NULL OR l.DocDate <= @toDate)" &
+                    " AND (@tailor = '' OR l.TailorCode = @tailor OR t.TailorName = @tailor COLLATE NOCASE)" &
+                    " AND (@docNo = 0 OR l.SLno = @docNo) ORDER BY l.Serial", connection)
+                command.Parameters.AddWithValue("@fromDate", If(fromDate = Nothing, Nothing, fromDate.ToString("yyyy-MM-dd")))
+                command.Parameters.AddWithValue("@toDate", If(toDate = Nothing, Nothing, toDate.ToString("yyyy-MM-dd")))
+                command.Parameters.AddWithValue("@tailor", tailor)
+                command.Parameters.AddWithValue("@docNo", docNo)
+                Dim table As New DataTable()
+                Using reader As SqliteDataReader = command.ExecuteReader()
+                    table.Load(reader)
+                End Using
+                Return table
+            End Using
+        End Function
+
+        ' Writes each line's new delivered total and the history rows in one transaction.
+        Public Function SaveLLDressDeliveryTailor(dto As LLdressDeliveryTailorDto) As Boolean
+            Using connection As SqliteConnection = OpenConnection(), transaction As SqliteTransaction = connection.BeginTransaction()
+                For Each line As LLdressDeliveryTailorInformation In dto.DressDeliveryList
+                    Using command As New SqliteCommand("UPDATE DressToTailor SET IssuedQty = @issuedQty WHERE SLno = @docNo AND TailorCode = @tailor AND ItemCode = @item", connection, transaction)
+                        command.Parameters.AddWithValue("@issuedQty", line.IssuedQty)
+                        command.Parameters.AddWithValue("@docNo", line.SerialNo)
+                        command.Parameters.AddWithValue("@tailor", line.Tailor)
+                        command.Parameters.AddWithValue("@item", line.Item)
+                        command.ExecuteNonQuery()
+                    End Using
+                Next
+                For Each history As LLdressDeliveryTailorInformationHistory In dto.DressDeliveryHistory
+                    Using command As New SqliteCommand("INSERT INTO DressDeliveryHistory (ListingNo, DocSerial, TailorCode, ItemCode, RequestedQty, IssuedQty, BalanceQty, CurrentQty, UserCode)" &
+                        " VALUES (@listingNo, @docSerial, @tailor, @item, @requestedQty, @issuedQty, @balanceQty, @currentQty, @user)", connection, transaction)
+                        command.Parameters.AddWithValue("@listingNo", history.ListingNo)
+                        command.Parameters.AddWithValue("@docSerial", history.DocSerial)
+                        command.Parameters.AddWithValue("@tailor", history.Tailor)
+                        command.Parameters.AddWithValue("@item", history.Item)
+                        command.Parameters.AddWithValue("@requestedQty", history.RequestedQty)
+                        command.Parameters.AddWithValue("@issuedQty", history.IssuedQty)
+                        command.Parameters.AddWithValue("@balanceQty", history.BalanceQty)
+                        command.Parameters.AddWithValue("@currentQty", history.CurrentQty)
+                        command.Parameters.AddWithValue("@user", history.User)
+                        command.ExecuteNonQuery()
+                    End Using
+                Next
+                transaction.Commit()
+            End Using
+            Return True
+        End Function
+
+    End Class
+End Namespace

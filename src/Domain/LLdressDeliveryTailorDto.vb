@@ -1,0 +1,29 @@
+Namespace Cylaza.Mediware.CAS.Domain
+    ' What one save of the screen writes: every line's new delivered total, and a history row for
+    ' each line that received something now.
+    Public Class LLdressDeliveryTailorDto
+        Public Property DressDeliveryList As List(Of LLdressDeliveryTailorInformation)
+        Public Property DressDeliveryHistory As List(Of LLdressDeliveryTailorInformationHistory)
+    End Class
+
+    Public Class LLdressDeliveryTailorInformation
+        Public Property SerialNo As Double
+        Public Property ReferenceNo As Double
+        Public Property Tailor As String
+        Public Property Item As String
+        Public Property IssuedQty As Double
+        Public Property User As String
+    End Class
+
+    Public Class LLdressDeliveryTailorInformationHistory
+        Public Property ListingNo As Double
+        Public Property DocSerial As Double
+        Public Property Tailor As String
+        Public Property Item As String
+        Public Property RequestedQty As Double
+        Public Property IssuedQty As Double
+        Public Property BalanceQty As Double
+        Public Property CurrentQty As Double
+        Public Property User As String
+    End Class
+End Namespace
