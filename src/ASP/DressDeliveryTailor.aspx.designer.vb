@@ -7,10 +7,32 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class laundry_dressdeliverytailor_aspx
         Inherits Global.Laundry_DressDeliveryTailor
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
         Private Shared __fileDependencies As Object
+        Private __markup As Dictionary(Of Integer, String)
+
+        ' Mono's System.Web cannot read a compiled page's string resource, so the markup pieces come
+        ' from ASP/DressDeliveryTailor.aspx.markup, embedded in the assembly, each one behind a
+        ' <!--@offset--> line that holds the offset the code below passes.
+        Private Shadows Function ReadStringResource() As Object
+            Dim parts() As String = System.Text.RegularExpressions.Regex.Split(New System.IO.StreamReader(Me.GetType().Assembly.GetManifestResourceStream("DressDeliveryTailor.aspx.markup")).ReadToEnd(), "<!--@(\d+)-->\r?\n")
+            Dim pieces As New Dictionary(Of Integer, String)
+            For i As Integer = 1 To parts.Length - 1 Step 2
+                pieces(CInt(parts(i))) = parts(i + 1)
+            Next
+            Return pieces
+        End Function
+
+        Private Shadows Sub SetStringResourcePointer(stringResourcePointer As Object, maxResourceOffset As Integer)
+            Me.__markup = CType(stringResourcePointer, Dictionary(Of Integer, String))
+        End Sub
+
+        Private Shadows Function CreateResourceBasedLiteralControl(offset As Integer, size As Integer, fAsciiOnly As Boolean) As LiteralControl
+            Return New LiteralControl(Me.__markup(offset))
+        End Function
 
         <DebuggerNonUserCode()>
         Public Sub New()
