@@ -21,6 +21,10 @@ Public Class Screen
         Return response.Content.ReadAsStringAsync().Result
     End Function
 
+    Public Function Fetch(address As String) As String
+        Return client.GetStringAsync(address).Result
+    End Function
+
     ' Posts the form back with the given name, value pairs over the values of its enabled fields.
     Public Sub PostBack(ParamArray fields() As String)
         Dim form As New Dictionary(Of String, String)
@@ -45,7 +49,7 @@ Public Class Screen
     End Function
 
     Public Function Rows() As Integer
-        Return Regex.Matches(Html, "<tr class=""TableData""").Count
+        Return Regex.Matches(Html, "<input name=""rptItemSelection\$ctl\d+\$txtIssued""").Count
     End Function
 
 End Class

@@ -43,11 +43,20 @@ Public Class ScreenTests
         browser.PostBack("rptItemSelection$ctl01$txtIssued", "2", "__EVENTTARGET", "cmdSave")
         Assert.Contains("ShowError('Info','Data Saved Successfully ')", browser.Html)
         Assert.Equal(5L, Query(Database, "SELECT IssuedQty FROM DressToTailor WHERE Serial = 1").Rows(0)(0))
-        Dim history As DataRow = Query(Database, "SELECT * FROM DressDeliveryHistory").Rows.Cast(Of DataRow)().Single()
+        Dim history As DataRow = Query(Database, "SELECT * FROM DressDeliveryHistory WHERE ListingNo = 1").Rows.Cast(Of DataRow)().Single()
         Assert.Equal("1 101 3 2 tester", String.Join(" ", {history("ListingNo"), history("DocSerial"), history("IssuedQty"), history("CurrentQty"), history("UserCode")}))
         browser.PostBack("txtDocNo", "999", "btnSearch", "Search[Alt+R]")
         browser.PostBack("__EVENTTARGET", "cmdSave")
         Assert.Contains("ShowError('Warning','No Data to Save.');", browser.Html)
+    End Sub
+
+    <Fact>
+    Public Sub HistoryListsTheReceiptsOfALine()
+        Dim browser As New Screen()
+        browser.PostBack("rptItemSelection$ctl03$txtIssued", "4", "__EVENTTARGET", "cmdSave")
+        Dim receipts As String = browser.Fetch(Screen.Site & "/Laundry/DressDeliveryHistory.ashx?docNo=102&tailor=T02&item=I01")
+        Assert.Matches("^\[\{""DeliveredOn"":""[-0-9: ]+"",""IssuedQty"":0,""CurrentQty"":4,""BalanceQty"":6,""UserCode"":""tester""\}\]$", receipts)
+        Assert.Equal("[]", browser.Fetch(Screen.Site & "/Laundry/DressDeliveryHistory.ashx?docNo=102&tailor=T01&item=I01"))
     End Sub
 
     <Fact>

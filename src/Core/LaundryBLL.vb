@@ -11,26 +11,38 @@ Namespace Cylaza.Mediware.CAS.Core
             Return connection
         End Function
 
-        ' Lines of the documents that sent dresses to tailors, fully delivered ones included.
-        ' A date left at its default sets no bound on that side; an empty tailor and a docNo of 0
-        ' set no filter. The tailor matches a tailor's code or name.
-        Public Function GetTailorDeliveryDressData(fromDate As Date, toDate As Date, tailor As String, docNo As Integer) As DataTable
-            Using connection As SqliteConnection = OpenConnection(),
-                  command As New SqliteCommand("SELECT l.Serial, l.SLno, t.TailorName AS TAILORNAME, l.TailorCode AS TAILORCODE, i.ItemName, l.ItemCode, l.RequiredQty, l.TailoringRate, l.IssuedQty" &
-                    " FROM DressToTailor l JOIN Tailor t ON t.TailorCode = l.TailorCode JOIN Item i ON i.ItemCode = l.ItemCode" &
-                    " WHERE (@fromDate IS NULL OR l.DocDate >= @fromDate) AND (@toDate IS NULL OR l.DocDate <= @toDate)" &
-                    " AND (@tailor = '' OR l.TailorCode = @tailor OR t.TailorName = @tailor COLLATE NOCASE)" &
-                    " AND (@docNo = 0 OR l.SLno = @docNo) ORDER BY l.Serial", connection)
-                command.Parameters.AddWithValue("@fromDate", If(fromDate = Nothing, Nothing, fromDate.ToString("yyyy-MM-dd")))
-                command.Parameters.AddWithValue("@toDate", If(toDate = Nothing, Nothing, toDate.ToString("yyyy-MM-dd")))
-                command.Parameters.AddWithValue("@tailor", tailor)
-                command.Parameters.AddWithValue("@docNo", docNo)
+        ' Runs a query with its parameters given as name, value pairs.
+        Private Function Fill(sql As String, ParamArray parameters() As Object) As DataTable
+            Using connection As SqliteConnection = OpenConnection(), command As New SqliteCommand(sql, connection)
+                For i As Integer = 0 To parameters.Length - 1 Step 2
+                    command.Parameters.AddWithValue(CStr(parameters(i)), parameters(i + 1))
+                Next
                 Dim table As New DataTable()
                 Using reader As SqliteDataReader = command.ExecuteReader()
                     table.Load(reader)
                 End Using
                 Return table
             End Using
+        End Function
+
+        ' Lines of the documents that sent dresses to tailors, fully delivered ones included.
+        ' A date left at its default sets no bound on that side; an empty tailor and a docNo of 0
+        ' set no filter. The tailor matches a tailor's code or name.
+        Public Function GetTailorDeliveryDressData(fromDate As Date, toDate As Date, tailor As String, docNo As Integer) As DataTable
+            Return Fill("SELECT l.Serial, l.SLno, t.TailorName AS TAILORNAME, l.TailorCode AS TAILORCODE, i.ItemName, l.ItemCode, l.RequiredQty, l.TailoringRate, l.IssuedQty" &
+                " FROM DressToTailor l JOIN Tailor t ON t.TailorCode = l.TailorCode JOIN Item i ON i.ItemCode = l.ItemCode" &
+                " WHERE (@fromDate IS NULL OR l.DocDate >= @fromDate) AND (@toDate IS NULL OR l.DocDate <= @toDate)" &
+                " AND (@tailor = '' OR l.TailorCode = @tailor OR t.TailorName = @tailor COLLATE NOCASE)" &
+                " AND (@docNo = 0 OR l.SLno = @docNo) ORDER BY l.Serial",
+                "@fromDate", If(fromDate = Nothing, Nothing, fromDate.ToString("yyyy-MM-dd")), "@toDate", If(toDate = Nothing, Nothing, toDate.ToString("yyyy-MM-dd")),
+                "@tailor", tailor, "@docNo", docNo)
+        End Function
+
+        ' The receipts saved for one line, oldest first.
+        Public Function GetTailorDeliveryDressHistory(docNo As Integer, tailor As String, item As String) As DataTable
+            Return Fill("SELECT DeliveredOn, IssuedQty, CurrentQty, BalanceQty, UserCode FROM DressDeliveryHistory" &
+                " WHERE DocSerial = @docNo AND TailorCode = @tailor AND ItemCode = @item ORDER BY HistoryId",
+                "@docNo", docNo, "@tailor", tailor, "@item", item)
         End Function
 
         ' Writes each line's new delivered total and the history rows in one transaction.
