@@ -11,12 +11,17 @@ Namespace Cylaza.Mediware.CAS.Core
             Return connection
         End Function
 
-        ' Runs a query with its parameters given as name, value pairs.
+        ' A command with its parameters given as name, value pairs.
+        Private Function NewCommand(connection As SqliteConnection, sql As String, ParamArray parameters() As Object) As SqliteCommand
+            Dim command As New SqliteCommand(sql, connection)
+            For i As Integer = 0 To parameters.Length - 1 Step 2
+                command.Parameters.AddWithValue(CStr(parameters(i)), parameters(i + 1))
+            Next
+            Return command
+        End Function
+
         Private Function Fill(sql As String, ParamArray parameters() As Object) As DataTable
-            Using connection As SqliteConnection = OpenConnection(), command As New SqliteCommand(sql, connection)
-                For i As Integer = 0 To parameters.Length - 1 Step 2
-                    command.Parameters.AddWithValue(CStr(parameters(i)), parameters(i + 1))
-                Next
+            Using connection As SqliteConnection = OpenConnection(), command As SqliteCommand = NewCommand(connection, sql, parameters)
                 Dim table As New DataTable()
                 Using reader As SqliteDataReader = command.ExecuteReader()
                     table.Load(reader)
@@ -49,26 +54,16 @@ Namespace Cylaza.Mediware.CAS.Core
         Public Function SaveLLDressDeliveryTailor(dto As LLdressDeliveryTailorDto) As Boolean
             Using connection As SqliteConnection = OpenConnection(), transaction As SqliteTransaction = connection.BeginTransaction()
                 For Each line As LLdressDeliveryTailorInformation In dto.DressDeliveryList
-                    Using command As New SqliteCommand("UPDATE DressToTailor SET IssuedQty = @issuedQty WHERE SLno = @docNo AND TailorCode = @tailor AND ItemCode = @item", connection, transaction)
-                        command.Parameters.AddWithValue("@issuedQty", line.IssuedQty)
-                        command.Parameters.AddWithValue("@docNo", line.SerialNo)
-                        command.Parameters.AddWithValue("@tailor", line.Tailor)
-                        command.Parameters.AddWithValue("@item", line.Item)
+                    Using command As SqliteCommand = NewCommand(connection, "UPDATE DressToTailor SET IssuedQty = @issuedQty WHERE SLno = @docNo AND TailorCode = @tailor AND ItemCode = @item",
+                        "@issuedQty", line.IssuedQty, "@docNo", line.SerialNo, "@tailor", line.Tailor, "@item", line.Item)
                         command.ExecuteNonQuery()
                     End Using
                 Next
                 For Each history As LLdressDeliveryTailorInformationHistory In dto.DressDeliveryHistory
-                    Using command As New SqliteCommand("INSERT INTO DressDeliveryHistory (ListingNo, DocSerial, TailorCode, ItemCode, RequestedQty, IssuedQty, BalanceQty, CurrentQty, UserCode)" &
-                        " VALUES (@listingNo, @docSerial, @tailor, @item, @requestedQty, @issuedQty, @balanceQty, @currentQty, @user)", connection, transaction)
-                        command.Parameters.AddWithValue("@listingNo", history.ListingNo)
-                        command.Parameters.AddWithValue("@docSerial", history.DocSerial)
-                        command.Parameters.AddWithValue("@tailor", history.Tailor)
-                        command.Parameters.AddWithValue("@item", history.Item)
-                        command.Parameters.AddWithValue("@requestedQty", history.RequestedQty)
-                        command.Parameters.AddWithValue("@issuedQty", history.IssuedQty)
-                        command.Parameters.AddWithValue("@balanceQty", history.BalanceQty)
-                        command.Parameters.AddWithValue("@currentQty", history.CurrentQty)
-                        command.Parameters.AddWithValue("@user", history.User)
+                    Using command As SqliteCommand = NewCommand(connection, "INSERT INTO DressDeliveryHistory (ListingNo, DocSerial, TailorCode, ItemCode, RequestedQty, IssuedQty, BalanceQty, CurrentQty, UserCode)" &
+                        " VALUES (@listingNo, @docSerial, @tailor, @item, @requestedQty, @issuedQty, @balanceQty, @currentQty, @user)",
+                        "@listingNo", history.ListingNo, "@docSerial", history.DocSerial, "@tailor", history.Tailor, "@item", history.Item, "@requestedQty", history.RequestedQty,
+                        "@issuedQty", history.IssuedQty, "@balanceQty", history.BalanceQty, "@currentQty", history.CurrentQty, "@user", history.User)
                         command.ExecuteNonQuery()
                     End Using
                 Next
