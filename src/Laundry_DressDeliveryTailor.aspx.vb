@@ -92,8 +92,8 @@ Public Class Laundry_DressDeliveryTailor
 
             If (Not txtFRMdate.Value = "") Then
                 If (Not _genFun.ConvertToDate(txtFRMdate.Value, DocDate, "dd/MM/yyyy")) Then
-                    ' This exception goes to the catch below and is only logged. The grid keeps
-                    ' its previous contents.
+                    ' This exception goes to the catch below, which logs it and shows it. The grid
+                    ' keeps its previous contents.
                     Throw New Exception("Invalid Transaction Date")
                 End If
             End If
@@ -128,6 +128,7 @@ Public Class Laundry_DressDeliveryTailor
             End If
 
         Catch ex As Exception
+            RunScript("ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
             Dim _genFun As New GenFunction()
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
 

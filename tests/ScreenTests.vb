@@ -27,6 +27,7 @@ Public Class ScreenTests
         browser.PostBack("txtDocNo", "102", "txtFRMdate", "31/02/2026", "btnSearch", "Search[Alt+R]")
         Assert.Equal(3, browser.Rows())
         Assert.Contains("Invalid Transaction Date", IO.File.ReadAllText(IO.Path.Combine(Screen.AppData, "Log.txt")))
+        Assert.Contains("ShowError('Error','Invalid Transaction Date');", browser.Html)
         browser.PostBack("txtDocNo", "102", "txtFRMdate", "10/12/2026", "btnSearch", "Search[Alt+R]")
         Assert.Equal(1, browser.Rows())
         Assert.Contains("Mary Stitch", browser.Html)
