@@ -74,6 +74,8 @@ Public Class Laundry_DressDeliveryTailor
         Catch ex As Exception
             Dim _genFun As New GenFunction()
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            ' A search reports the failure itself rather than saying that no data exists.
+            If (forSearch) Then Throw
 
         End Try
     End Sub
