@@ -201,8 +201,9 @@ Public Class Laundry_DressDeliveryTailor
                     objStockItemDto.Item = CType(rptItemSelection.Items(rowcount).FindControl("hidItemCode"), HtmlInputHidden).Value.Replace("'", "''")
                     ReqQty = CDbl(Val(CType(rptItemSelection.Items(rowcount).FindControl("hidIssuedQty"), HtmlInputHidden).Value.Replace("'", "''")))
                     IssuedQty = CDbl(Val(CType(rptItemSelection.Items(rowcount).FindControl("txtIssued"), HtmlInputText).Value.Replace("'", "''")))
-                    ' The stored quantity is cumulative: the earlier total from hidIssuedQty plus
-                    ' the amount typed now. For example, 3 already received and 2 entered gives 5.
+                    ' The quantity is cumulative: the earlier total from hidIssuedQty plus the
+                    ' amount typed now. For example, 3 already received and 2 entered gives 5. The
+                    ' save adds the amount typed now to the total as it is stored.
                     objStockItemDto.IssuedQty = ReqQty + IssuedQty
                     objStockItemDto.User = CStr(Session("UserCode"))
                     lpDtlList.Add(objStockItemDto)

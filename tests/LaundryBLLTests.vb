@@ -45,7 +45,8 @@ Public Class LaundryBLLTests
         AddLines(file)
         Dim dto As New LLdressDeliveryTailorDto With {
             .DressDeliveryList = New List(Of LLdressDeliveryTailorInformation) From {Delivery(101, "T01", "I01", 5)},
-            .DressDeliveryHistory = New List(Of LLdressDeliveryTailorInformationHistory) From {New LLdressDeliveryTailorInformationHistory()}}
+            .DressDeliveryHistory = New List(Of LLdressDeliveryTailorInformationHistory) From {New LLdressDeliveryTailorInformationHistory With {
+                .DocSerial = 101, .Tailor = "T01", .Item = "I01", .CurrentQty = 2}, New LLdressDeliveryTailorInformationHistory()}}
         Assert.ThrowsAny(Of Exception)(Function() New LaundryBLL().SaveLLDressDeliveryTailor(dto))
         Assert.Equal(3L, Query(file, "SELECT IssuedQty FROM DressToTailor WHERE Serial = 1").Rows(0)(0))
     End Sub

@@ -50,12 +50,16 @@ Namespace Cylaza.Mediware.CAS.Core
                 "@docNo", docNo, "@tailor", tailor, "@item", item)
         End Function
 
-        ' Writes each line's new delivered total and the history rows in one transaction.
+        ' Adds each line's receipt (its history row's CurrentQty) to the delivered total as it is
+        ' stored now, so a save made meanwhile from another screen is kept, and writes the history
+        ' rows, in one transaction.
         Public Function SaveLLDressDeliveryTailor(dto As LLdressDeliveryTailorDto) As Boolean
             Using connection As SqliteConnection = OpenConnection(), transaction As SqliteTransaction = connection.BeginTransaction()
                 For Each line As LLdressDeliveryTailorInformation In dto.DressDeliveryList
-                    Using command As SqliteCommand = NewCommand(connection, "UPDATE DressToTailor SET IssuedQty = @issuedQty WHERE SLno = @docNo AND TailorCode = @tailor AND ItemCode = @item",
-                        "@issuedQty", line.IssuedQty, "@docNo", line.SerialNo, "@tailor", line.Tailor, "@item", line.Item)
+                    Dim receipt As LLdressDeliveryTailorInformationHistory = dto.DressDeliveryHistory.Find(Function(h) h.DocSerial = line.SerialNo AndAlso h.Tailor = line.Tailor AndAlso h.Item = line.Item)
+                    If receipt Is Nothing Then Continue For
+                    Using command As SqliteCommand = NewCommand(connection, "UPDATE DressToTailor SET IssuedQty = IssuedQty + @currentQty WHERE SLno = @docNo AND TailorCode = @tailor AND ItemCode = @item",
+                        "@currentQty", receipt.CurrentQty, "@docNo", line.SerialNo, "@tailor", line.Tailor, "@item", line.Item)
                         command.ExecuteNonQuery()
                     End Using
                 Next

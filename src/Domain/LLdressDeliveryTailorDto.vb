@@ -1,6 +1,6 @@
 Namespace Cylaza.Mediware.CAS.Domain
-    ' What one save of the screen writes: every line's new delivered total, and a history row for
-    ' each line that received something now.
+    ' What one save of the screen sends: every line's new delivered total, and a history row for
+    ' each line that received something now, whose CurrentQty the save adds to the stored total.
     Public Class LLdressDeliveryTailorDto
         Public Property DressDeliveryList As List(Of LLdressDeliveryTailorInformation)
         Public Property DressDeliveryHistory As List(Of LLdressDeliveryTailorInformationHistory)
