@@ -50,20 +50,16 @@ Namespace Cylaza.Mediware.CAS.Core
                 "@docNo", docNo, "@tailor", tailor, "@item", item)
         End Function
 
-        ' Adds each line's receipt (its history row's CurrentQty) to the delivered total as it is
+        ' For each receipt (history row), adds its CurrentQty to the line's delivered total as it is
         ' stored now, so a save made meanwhile from another screen is kept, and writes the history
-        ' rows, in one transaction.
+        ' row, all in one transaction.
         Public Function SaveLLDressDeliveryTailor(dto As LLdressDeliveryTailorDto) As Boolean
             Using connection As SqliteConnection = OpenConnection(), transaction As SqliteTransaction = connection.BeginTransaction()
-                For Each line As LLdressDeliveryTailorInformation In dto.DressDeliveryList
-                    Dim receipt As LLdressDeliveryTailorInformationHistory = dto.DressDeliveryHistory.Find(Function(h) h.DocSerial = line.SerialNo AndAlso h.Tailor = line.Tailor AndAlso h.Item = line.Item)
-                    If receipt Is Nothing Then Continue For
+                For Each history As LLdressDeliveryTailorInformationHistory In dto.DressDeliveryHistory
                     Using command As SqliteCommand = NewCommand(connection, "UPDATE DressToTailor SET IssuedQty = IssuedQty + @currentQty WHERE SLno = @docNo AND TailorCode = @tailor AND ItemCode = @item",
-                        "@currentQty", receipt.CurrentQty, "@docNo", line.SerialNo, "@tailor", line.Tailor, "@item", line.Item)
+                        "@currentQty", history.CurrentQty, "@docNo", history.DocSerial, "@tailor", history.Tailor, "@item", history.Item)
                         command.ExecuteNonQuery()
                     End Using
-                Next
-                For Each history As LLdressDeliveryTailorInformationHistory In dto.DressDeliveryHistory
                     Using command As SqliteCommand = NewCommand(connection, "INSERT INTO DressDeliveryHistory (ListingNo, DocSerial, TailorCode, ItemCode, RequestedQty, IssuedQty, BalanceQty, CurrentQty, UserCode)" &
                         " VALUES (@listingNo, @docSerial, @tailor, @item, @requestedQty, @issuedQty, @balanceQty, @currentQty, @user)",
                         "@listingNo", history.ListingNo, "@docSerial", history.DocSerial, "@tailor", history.Tailor, "@item", history.Item, "@requestedQty", history.RequestedQty,

@@ -1,6 +1,7 @@
 Namespace Cylaza.Mediware.CAS.Domain
     ' What one save of the screen sends: every line's new delivered total, and a history row for
-    ' each line that received something now, whose CurrentQty the save adds to the stored total.
+    ' each line that received something now. The save works from the history rows alone: it adds
+    ' each one's CurrentQty to the stored total.
     Public Class LLdressDeliveryTailorDto
         Public Property DressDeliveryList As List(Of LLdressDeliveryTailorInformation)
         Public Property DressDeliveryHistory As List(Of LLdressDeliveryTailorInformationHistory)
