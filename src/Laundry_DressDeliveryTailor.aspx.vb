@@ -85,15 +85,13 @@ Public Class Laundry_DressDeliveryTailor
 
     Protected Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
         Try
-            Dim _LaundryBLL As New LaundryBLL()
-            Dim searchDS As New DataTable
-            Dim DocDate, DocDate1 As DateTime
+            Dim FromDate, ToDate As DateTime
             Dim _genFun As New GenFunction()
             Dim docnum As Integer = 0
             Dim tailor As String = ""
 
             If (Not txtFRMdate.Value = "") Then
-                If (Not _genFun.ConvertToDate(txtFRMdate.Value, DocDate, "dd/MM/yyyy")) Then
+                If (Not _genFun.ConvertToDate(txtFRMdate.Value, FromDate, "dd/MM/yyyy")) Then
                     ' This exception goes to the catch below, which logs it and shows it. The grid
                     ' keeps its previous contents.
                     Throw New Exception("Invalid Transaction Date")
@@ -101,7 +99,7 @@ Public Class Laundry_DressDeliveryTailor
             End If
 
             If (Not txtTOdate.Value = "") Then
-                If (Not _genFun.ConvertToDate(txtTOdate.Value, DocDate1, "dd/MM/yyyy")) Then
+                If (Not _genFun.ConvertToDate(txtTOdate.Value, ToDate, "dd/MM/yyyy")) Then
                     Throw New Exception("Invalid Transaction Date")
                 End If
             End If
@@ -118,7 +116,7 @@ Public Class Laundry_DressDeliveryTailor
             End If
             ' An empty date box leaves its variable at the DateTime default, which is passed on as
             ' it is.
-            fillRepeater(True, DocDate, DocDate1, tailor, docnum)
+            fillRepeater(True, FromDate, ToDate, tailor, docnum)
             ' If nothing matches, the filter boxes are cleared and a warning is shown.
             If (rptItemSelection.Items.Count <= 0) Then
                 emty_data.Visible = True
@@ -146,7 +144,7 @@ Public Class Laundry_DressDeliveryTailor
         ' Each call gets its own key from the time and a random number. Several blocks with the
         ' same type and key in one request would be dropped, and this method may be called several
         ' times in one postback.
-        ScriptManager.RegisterClientScriptBlock(Me, Me.[GetType](), DateTime.Now.ToString("yyyyMMddHHmmss") & CStr(Rnd(1500)), Script, True)
+        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & CStr(Rnd(1500)), Script, True)
     End Sub
     Protected Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
         Try
