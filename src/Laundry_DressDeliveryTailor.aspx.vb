@@ -176,64 +176,62 @@ Public Class Laundry_DressDeliveryTailor
         Try
 
             Try
-                Dim lpDtlList As New List(Of LLdressDeliveryTailorInformation)
-                Dim lpdtoList As New LLdressDeliveryTailorDto
+                Dim lstDelivery As New List(Of LLdressDeliveryTailorInformation)
+                Dim deliveryDto As New LLdressDeliveryTailorDto
                 Dim LaundryBLL As New LaundryBLL()
-                Dim genfun As New GenFunction()
-                Dim lpDt As New DataTable
-                Dim IssuedQty As Double
-                Dim ReqQty As Double
+                Dim CurrentQty As Double
+                Dim EarlierIssuedQty As Double
                 Dim res As Boolean = False
 
                 Dim lstHistory As New List(Of LLdressDeliveryTailorInformationHistory)
 
                 For rowcount = 0 To rptItemSelection.Items.Count - 1
 
-                    Dim objStockItemDto As New LLdressDeliveryTailorInformation
-                    objStockItemDto.SerialNo = CDbl(CType(rptItemSelection.Items(rowcount).FindControl("hidSLno"), HtmlInputHidden).Value)
+                    Dim delivery As New LLdressDeliveryTailorInformation
+                    delivery.SerialNo = CDbl(CType(rptItemSelection.Items(rowcount).FindControl("hidSLno"), HtmlInputHidden).Value)
                     ' ReferenceNo is the 1-based position of the row in the repeater, not a value
                     ' read from the row.
-                    objStockItemDto.ReferenceNo = CDbl(rowcount + 1)
+                    delivery.ReferenceNo = rowcount + 1
                     ' Single quotes are doubled before the values go into the data objects.
-                    objStockItemDto.Tailor = CType(rptItemSelection.Items(rowcount).FindControl("hidTailorCode"), HtmlInputHidden).Value.Replace("'", "''")
-                    objStockItemDto.Item = CType(rptItemSelection.Items(rowcount).FindControl("hidItemCode"), HtmlInputHidden).Value.Replace("'", "''")
-                    ReqQty = CDbl(Val(CType(rptItemSelection.Items(rowcount).FindControl("hidIssuedQty"), HtmlInputHidden).Value.Replace("'", "''")))
-                    IssuedQty = CDbl(Val(CType(rptItemSelection.Items(rowcount).FindControl("txtIssued"), HtmlInputText).Value.Replace("'", "''")))
+                    delivery.Tailor = CType(rptItemSelection.Items(rowcount).FindControl("hidTailorCode"), HtmlInputHidden).Value.Replace("'", "''")
+                    delivery.Item = CType(rptItemSelection.Items(rowcount).FindControl("hidItemCode"), HtmlInputHidden).Value.Replace("'", "''")
+                    EarlierIssuedQty = Val(CType(rptItemSelection.Items(rowcount).FindControl("hidIssuedQty"), HtmlInputHidden).Value.Replace("'", "''"))
+                    CurrentQty = Val(CType(rptItemSelection.Items(rowcount).FindControl("txtIssued"), HtmlInputText).Value.Replace("'", "''"))
                     ' The quantity is cumulative: the earlier total from hidIssuedQty plus the
                     ' amount typed now. For example, 3 already received and 2 entered gives 5. The
                     ' save adds the amount typed now to the total as it is stored.
-                    objStockItemDto.IssuedQty = ReqQty + IssuedQty
-                    objStockItemDto.User = CStr(Session("UserCode"))
-                    lpDtlList.Add(objStockItemDto)
+                    delivery.IssuedQty = EarlierIssuedQty + CurrentQty
+                    delivery.User = CStr(Session("UserCode"))
+                    lstDelivery.Add(delivery)
 
                     ' A history row is written only for rows where a positive quantity was
                     ' entered. Every row still goes into the delivery list, with its total
                     ' unchanged when nothing was entered.
-                    If (IssuedQty > 0) Then
+                    If (CurrentQty > 0) Then
                         Dim history As New LLdressDeliveryTailorInformationHistory
 
                         history.ListingNo = CDbl(CType(rptItemSelection.Items(rowcount).FindControl("hidListSerial"), HtmlInputHidden).Value)
                         history.DocSerial = CDbl(CType(rptItemSelection.Items(rowcount).FindControl("hidSLno"), HtmlInputHidden).Value)
                         history.Tailor = CType(rptItemSelection.Items(rowcount).FindControl("hidTailorCode"), HtmlInputHidden).Value.Replace("'", "''")
                         history.Item = CType(rptItemSelection.Items(rowcount).FindControl("hidItemCode"), HtmlInputHidden).Value.Replace("'", "''")
-                        history.RequestedQty = CDbl(Val(CType(rptItemSelection.Items(rowcount).FindControl("hidQty"), HtmlInputHidden).Value.Replace("'", "''")))
+                        history.RequestedQty = Val(CType(rptItemSelection.Items(rowcount).FindControl("hidQty"), HtmlInputHidden).Value.Replace("'", "''"))
                         ' In the history row, IssuedQty is the total before this save, CurrentQty
                         ' is this receipt alone and BalanceQty is the balance as it was bound. For
                         ' the example above that is 3 and 2.
-                        history.IssuedQty = ReqQty
-                        history.BalanceQty = CDbl(Val(CType(rptItemSelection.Items(rowcount).FindControl("hidBalanceQty"), TextBox).Text.Replace("'", "''")))
-                        history.CurrentQty = IssuedQty
+                        history.IssuedQty = EarlierIssuedQty
+                        history.BalanceQty = Val(CType(rptItemSelection.Items(rowcount).FindControl("hidBalanceQty"), TextBox).Text.Replace("'", "''"))
+                        history.CurrentQty = CurrentQty
                         history.User = CStr(Session("UserCode"))
                         lstHistory.Add(history)
                     End If
 
                 Next
-                lpdtoList.DressDeliveryList = lpDtlList
-                lpdtoList.DressDeliveryHistory = lstHistory
+                deliveryDto.DressDeliveryList = lstDelivery
+                deliveryDto.DressDeliveryHistory = lstHistory
                 ' With an empty grid no save is attempted and the result stays False.
                 If (rptItemSelection.Items.Count > 0) Then
                     RunScript("$('#cmdSave').attr('disabled', 'disabled');")
-                    res = LaundryBLL.SaveLLDressDeliveryTailor(lpdtoList)
+                    res = LaundryBLL.SaveLLDressDeliveryTailor(deliveryDto)
 
                 Else
                     res = False
