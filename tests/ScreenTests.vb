@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Http
 Imports Xunit
 
-' The jobs of the screen, over HTTP against the site that the test command started.
+' What the screen does, over HTTP against the site that the test command started.
 Public Class ScreenTests
     Private Shared ReadOnly Database As String = IO.Path.Combine(Screen.AppData, "Laundry.db")
 
